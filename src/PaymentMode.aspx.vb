@@ -112,23 +112,23 @@ Namespace ASP
         End Function
 
         ''' <summary>
-        ''' Writes the head children interleaved with slices of the shared UTF-8 resource. The
-        ''' slices are contiguous: 0+349 = 349, 349+59045 = 59394, and 59394+34153 = 93547, which is
-        ''' where __Render__control7 continues.
+        ''' Writes the head children interleaved with slices of the shared UTF-8 resource, which is
+        ''' PaymentMode.aspx itself. Each slice is the literal markup between two server parts, so
+        ''' the slices skip the server tags and are not contiguous.
         ''' </summary>
         Private Sub __RenderHead1(ByVal __w As HtmlTextWriter, ByVal parameterContainer As Control)
             parameterContainer.Controls(0).RenderControl(__w)
             parameterContainer.Controls(1).RenderControl(__w)
             parameterContainer.Controls(2).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 0, 349, True)
+            Me.WriteUTF8ResourceString(__w, 1817, 5, True)
             parameterContainer.Controls(3).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 349, 59045, True)
+            Me.WriteUTF8ResourceString(__w, 1932, 687, True)
             ' The value lands inside a single-quoted JavaScript literal. JavaScriptStringEncode
             ' escapes quotes, backslashes and angle brackets, so the value cannot close the string
             ' or the script block. Request("amt") also searches form fields, cookies and server
             ' variables, not only the query string. A missing amt yields an empty string.
             __w.Write(HttpUtility.JavaScriptStringEncode(Me.Request("amt")))
-            Me.WriteUTF8ResourceString(__w, 59394, 34153, True)
+            Me.WriteUTF8ResourceString(__w, 2675, 17, True)
         End Sub
 
         <DebuggerNonUserCode()>
@@ -764,19 +764,19 @@ Namespace ASP
         End Sub
 
         ''' <summary>
-        ''' Continues the resource at 93547, where __RenderHead1 stopped. Each slice starts where
-        ''' the previous one ended, for example 93547+484 = 94031 and 95113+424 = 95537. The final
-        ''' slice ends at 108302+10063 = 118365. Changing any length means shifting every later
-        ''' offset.
+        ''' Continues the resource at 3239, the markup after the UpdatePanel's ContentTemplate
+        ''' tag. Each slice is the literal markup between two controls, so the slices skip the
+        ''' server tags and are not contiguous. The final slice ends at 20469+164 = 20633. Any edit
+        ''' to PaymentMode.aspx moves these offsets.
         ''' </summary>
         Private Sub __Render__control7(ByVal __w As HtmlTextWriter, ByVal parameterContainer As Control)
-            Me.WriteUTF8ResourceString(__w, 93547, 484, True)
+            Me.WriteUTF8ResourceString(__w, 3239, 626, True)
             parameterContainer.Controls(0).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 94031, 1082, True)
+            Me.WriteUTF8ResourceString(__w, 4082, 372, True)
             parameterContainer.Controls(1).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 95113, 424, True)
+            Me.WriteUTF8ResourceString(__w, 4745, 365, True)
             parameterContainer.Controls(2).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 95537, 408, True)
+            Me.WriteUTF8ResourceString(__w, 5331, 432, True)
             parameterContainer.Controls(3).RenderControl(__w)
             ' Short markup runs are written directly instead of coming from the resource. They do
             ' not move the resource offsets.
@@ -784,35 +784,35 @@ Namespace ASP
             parameterContainer.Controls(4).RenderControl(__w)
             __w.Write(vbCrLf & "                                            </td>" & vbCrLf & "                                            <td>" & vbCrLf & "                                                ")
             parameterContainer.Controls(5).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 95945, 1261, True)
+            Me.WriteUTF8ResourceString(__w, 6665, 769, True)
             parameterContainer.Controls(6).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 97206, 439, True)
+            Me.WriteUTF8ResourceString(__w, 7729, 362, True)
             parameterContainer.Controls(7).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 97645, 451, True)
+            Me.WriteUTF8ResourceString(__w, 8225, 351, True)
             parameterContainer.Controls(8).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 98096, 431, True)
+            Me.WriteUTF8ResourceString(__w, 8730, 378, True)
             parameterContainer.Controls(9).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 98527, 431, True)
+            Me.WriteUTF8ResourceString(__w, 9215, 369, True)
             parameterContainer.Controls(10).RenderControl(__w)
             __w.Write(vbCrLf & "                                                    ")
             parameterContainer.Controls(11).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 98958, 437, True)
+            Me.WriteUTF8ResourceString(__w, 9913, 348, True)
             parameterContainer.Controls(12).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 99395, 1339, True)
+            Me.WriteUTF8ResourceString(__w, 10412, 515, True)
             parameterContainer.Controls(13).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 100734, 433, True)
+            Me.WriteUTF8ResourceString(__w, 11218, 308, True)
             parameterContainer.Controls(14).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 101167, 439, True)
+            Me.WriteUTF8ResourceString(__w, 11673, 317, True)
             parameterContainer.Controls(15).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 101606, 443, True)
+            Me.WriteUTF8ResourceString(__w, 12146, 373, True)
             parameterContainer.Controls(16).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 102049, 436, True)
+            Me.WriteUTF8ResourceString(__w, 12621, 311, True)
             parameterContainer.Controls(17).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 102485, 436, True)
+            Me.WriteUTF8ResourceString(__w, 13083, 350, True)
             parameterContainer.Controls(18).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 102921, 442, True)
+            Me.WriteUTF8ResourceString(__w, 13583, 365, True)
             parameterContainer.Controls(19).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 103363, 358, True)
+            Me.WriteUTF8ResourceString(__w, 14067, 114, True)
             parameterContainer.Controls(20).RenderControl(__w)
             ' Closes the divpayment and Clear blocks before the hidden fields, so controls 21 to
             ' 23 render outside the card table.
@@ -830,7 +830,7 @@ Namespace ASP
             parameterContainer.Controls(25).RenderControl(__w)
             __w.Write(vbCrLf & "                </b>" & vbCrLf & "                <br />" & vbCrLf & "                <br />" & vbCrLf & "                Customer :" & vbCrLf & "                ")
             parameterContainer.Controls(26).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 103721, 350, True)
+            Me.WriteUTF8ResourceString(__w, 15140, 224, True)
             parameterContainer.Controls(27).RenderControl(__w)
             __w.Write(vbCrLf & "                            </td>" & vbCrLf & "                            <td>Invoice Date" & vbCrLf & "                            </td>" & vbCrLf & "                            <td>:" & vbCrLf & "                                ")
             parameterContainer.Controls(28).RenderControl(__w)
@@ -838,7 +838,7 @@ Namespace ASP
             parameterContainer.Controls(29).RenderControl(__w)
             __w.Write(vbCrLf & "                            </td>" & vbCrLf & "                            <td>Payment Types" & vbCrLf & "                            </td>" & vbCrLf & "                            <td>:" & vbCrLf & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab)
             parameterContainer.Controls(30).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 104071, 257, True)
+            Me.WriteUTF8ResourceString(__w, 16677, 236, True)
             parameterContainer.Controls(31).RenderControl(__w)
             __w.Write(vbCrLf & "                            </td>" & vbCrLf & "                            <td>Cheque/DD Date" & vbCrLf & "                            </td>" & vbCrLf & "                            <td>:" & vbCrLf & "                                ")
             parameterContainer.Controls(32).RenderControl(__w)
@@ -846,23 +846,23 @@ Namespace ASP
             parameterContainer.Controls(33).RenderControl(__w)
             __w.Write(vbCrLf & "                            </td>" & vbCrLf & "                            <td>Cheque/DD No./Ref No." & vbCrLf & "                            </td>" & vbCrLf & "                            <td>:" & vbCrLf & "                                ")
             parameterContainer.Controls(34).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 104328, 322, True)
+            Me.WriteUTF8ResourceString(__w, 18307, 238, True)
             parameterContainer.Controls(35).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 104650, 316, True)
+            Me.WriteUTF8ResourceString(__w, 18620, 171, True)
             parameterContainer.Controls(36).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 104966, 321, True)
+            Me.WriteUTF8ResourceString(__w, 18862, 243, True)
             parameterContainer.Controls(37).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 105287, 362, True)
+            Me.WriteUTF8ResourceString(__w, 19198, 184, True)
             parameterContainer.Controls(38).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 105649, 327, True)
+            Me.WriteUTF8ResourceString(__w, 19528, 241, True)
             parameterContainer.Controls(39).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 105976, 327, True)
+            Me.WriteUTF8ResourceString(__w, 19898, 173, True)
             parameterContainer.Controls(40).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 106303, 1999, True)
+            Me.WriteUTF8ResourceString(__w, 20195, 249, True)
             ' Reading Me.Session requires session state to be enabled for this page. A missing
             ' UserName entry writes nothing.
             __w.Write(Me.Session("UserName"))
-            Me.WriteUTF8ResourceString(__w, 108302, 10063, True)
+            Me.WriteUTF8ResourceString(__w, 20469, 164, True)
         End Sub
 
         <DebuggerNonUserCode()>
