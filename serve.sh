@@ -6,7 +6,7 @@
 set -eu
 cd "$(dirname "$0")"
 PORT=${PORT:-8080} FASTCGI_PORT=${FASTCGI_PORT:-9000}
-export PORT MONO_IOMAP=all
+export PORT
 dotnet build -nologo -v q src/App.vbproj
 dotnet build -nologo -v q stubs/SignIn.vbproj
 out=$PWD/out site=$PWD/out/site
@@ -41,6 +41,9 @@ fastcgi=$!
 nginx -c "$out/nginx/nginx.conf" &
 web=$!
 trap 'kill $web $fastcgi 2>/dev/null; wait 2>/dev/null' EXIT
-for i in $(seq 60); do (exec 3<>/dev/tcp/127.0.0.1/$FASTCGI_PORT) 2>/dev/null && break; sleep 1; done
+trap exit INT TERM
+for port in $FASTCGI_PORT $PORT; do
+    for i in $(seq 60); do (exec 3<>/dev/tcp/127.0.0.1/$port) 2>/dev/null && break; sleep 1; done
+done
 echo "Serving http://127.0.0.1:$PORT/Billing/PaymentMode.aspx?amt=12.50"
 if [ $# -gt 0 ]; then "$@"; else wait; fi
