@@ -58,8 +58,7 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Function __BuildControl__control2() As HtmlTitle
-            Dim title As HtmlTitle = New HtmlTitle()
-            Return title
+            Return New HtmlTitle()
         End Function
 
         <DebuggerNonUserCode()>
@@ -99,9 +98,8 @@ Namespace ASP
             ' The order of these four AddParsedSubObject calls fixes Controls(0) to Controls(3),
             ' which __RenderHead1 indexes by position. Reordering or inserting a child here shifts
             ' every index there.
-            Dim title As HtmlTitle = Me.__BuildControl__control2()
             Dim parser As IParserAccessor = head
-            parser.AddParsedSubObject(title)
+            parser.AddParsedSubObject(Me.__BuildControl__control2())
             parser.AddParsedSubObject(Me.__BuildControl__control3())
             parser.AddParsedSubObject(Me.__BuildControl__control4())
             parser.AddParsedSubObject(Me.__BuildControl__control5())
@@ -716,9 +714,8 @@ Namespace ASP
         ''' </summary>
         <DebuggerNonUserCode()>
         Private Sub __BuildControl__control7(ByVal __ctrl As Control)
-            Dim patientPay As HtmlInputText = Me.__BuildControltxtPatpay()
             Dim parser As IParserAccessor = __ctrl
-            parser.AddParsedSubObject(patientPay)
+            parser.AddParsedSubObject(Me.__BuildControltxtPatpay())
             parser.AddParsedSubObject(Me.__BuildControltxtCashAmt())
             parser.AddParsedSubObject(Me.__BuildControltxtcashsettled())
             parser.AddParsedSubObject(Me.__BuildControltxttotalsettled())
